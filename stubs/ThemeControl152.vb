@@ -22,8 +22,8 @@ MustInherit Class ThemeControl152 : Inherits Control
     Protected MustOverride Sub ColorHook()
     Protected MustOverride Sub PaintHook()
 
-    Protected Sub SetColor(name As String, r As Byte, g As Byte, b As Byte)
-        SetColor(name, Color.FromArgb(r, g, b))
+    Protected Sub SetColor(name As String, red As Byte, green As Byte, blue As Byte)
+        SetColor(name, Color.FromArgb(red, green, blue))
     End Sub
 
     Protected Sub SetColor(name As String, alpha As Byte, color As Color)
