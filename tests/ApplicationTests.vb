@@ -1,3 +1,7 @@
+' Windows Forms and its drawing library under Mono are not safe to use from two threads at once,
+' so the test classes run one after another.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 Public Class ApplicationTests
 
     ' Reaches the start's protected form factory, as the application framework does when it runs.
