@@ -8,14 +8,14 @@ Class FusionButton : Inherits ThemeControl152
         MyBase.New()
 
         ' The Down pair is the None pair reversed, so pressing flips the gradient.
-        SetColor("DownGradient1", CByte(255), CByte(127), CByte(1))
-        SetColor("DownGradient2", CByte(255), CByte(175), CByte(12))
-        SetColor("NoneGradient1", CByte(255), CByte(175), CByte(12))
-        SetColor("NoneGradient2", CByte(255), CByte(127), CByte(1))
-        SetColor("TextShade", CByte(30), Color.Black)
+        SetColor("DownGradient1", 255, 127, 1)
+        SetColor("DownGradient2", 255, 175, 12)
+        SetColor("NoneGradient1", 255, 175, 12)
+        SetColor("NoneGradient2", 255, 127, 1)
+        SetColor("TextShade", 30, Color.Black)
         SetColor("Text", Color.White)
-        SetColor("Border1", CByte(255), CByte(197), CByte(19))
-        SetColor("Border2", CByte(254), CByte(133), CByte(0))
+        SetColor("Border1", 255, 197, 19)
+        SetColor("Border2", 254, 133, 0)
 
     End Sub
 
